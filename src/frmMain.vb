@@ -23,18 +23,20 @@ Public Class frmMain
         ' Only ManagementException is caught here; other exceptions propagate.
         Try
             'query the serial ports using management and System.Management
-            Dim searcher As New ManagementObjectSearcher("SELECT * FROM Win32_PnPEntity")
-            'iterrate resulting collection
-            For Each port As ManagementObject In searcher.Get()
-                name = port("Name")               'get the name of the port
-                ' Matching is a case-sensitive substring test on the device name, so any PnP
-                ' entity whose name contains "COM" is listed. The Nothing check skips entries
-                ' without a name.
-                If port("Name") IsNot Nothing AndAlso port("Name").contains("COM") Then
-                    rtfResult.AppendText(port("Name") & vbLf)
-                    nCounter += 1
-                End If
-            Next
+            Using searcher As New ManagementObjectSearcher("SELECT * FROM Win32_PnPEntity"), ports As ManagementObjectCollection = searcher.Get()
+                'iterrate resulting collection
+                For Each port As ManagementObject In ports
+                    name = port("Name")               'get the name of the port
+                    ' Matching is a case-sensitive substring test on the device name, so any PnP
+                    ' entity whose name contains "COM" is listed. The Nothing check skips entries
+                    ' without a name.
+                    If port("Name") IsNot Nothing AndAlso port("Name").contains("COM") Then
+                        rtfResult.AppendText(port("Name") & vbLf)
+                        nCounter += 1
+                    End If
+                    port.Dispose()              'free the native handle of each object
+                Next
+            End Using
             If nCounter = 0 Then
                 rtfResult.AppendText("Der er ikke fundet nogle COM porte.")
             End If
