@@ -60,6 +60,9 @@ Public Class frmMain
         appThread.CurrentCulture = New CultureInfo(lang)
         appThread = Nothing
 
+        For Each oldControl As System.Windows.Forms.Control In Me.Controls.OfType(Of System.Windows.Forms.Control)().ToList()
+            oldControl.Dispose()    ' Frees its window handle; Clear alone only detaches it
+        Next
         Me.Controls.Clear()         ' This deletes all controls
         InitializeComponent()       ' ..and this regenerates them ( With new Language )
     End Sub
