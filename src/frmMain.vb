@@ -19,14 +19,12 @@ Public Class frmMain
 
         ' Code from: http://www.codeproject.com/Articles/11220/List-all-COM-Ports-including-USB-bridge-COM-ports
         'needs a reference to management
-        Dim name As String
         ' Only ManagementException is caught here; other exceptions propagate.
         Try
             'query the serial ports using management and System.Management
             Using searcher As New ManagementObjectSearcher("SELECT * FROM Win32_PnPEntity"), ports As ManagementObjectCollection = searcher.Get()
                 'iterrate resulting collection
                 For Each port As ManagementObject In ports
-                    name = port("Name")               'get the name of the port
                     ' Matching is a case-sensitive substring test on the device name, so any PnP
                     ' entity whose name contains "COM" is listed. The Nothing check skips entries
                     ' without a name.
