@@ -23,7 +23,7 @@ Partial Class frmMain
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmMain))
-        Me.MainMenuStrip = New System.Windows.Forms.MenuStrip()
+        Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
         Me.FilesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.changeLanguageToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.danskToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -33,14 +33,14 @@ Partial Class frmMain
         Me.OpdaterToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.OmToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.rtfResult = New System.Windows.Forms.RichTextBox()
-        Me.MainMenuStrip.SuspendLayout()
+        Me.MenuStrip1.SuspendLayout()
         Me.SuspendLayout()
         '
-        'MainMenuStrip
+        'MenuStrip1
         '
-        resources.ApplyResources(Me.MainMenuStrip, "MainMenuStrip")
-        Me.MainMenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FilesToolStripMenuItem, Me.OpdaterToolStripMenuItem, Me.OmToolStripMenuItem})
-        Me.MainMenuStrip.Name = "MainMenuStrip"
+        resources.ApplyResources(Me.MenuStrip1, "MenuStrip1")
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FilesToolStripMenuItem, Me.OpdaterToolStripMenuItem, Me.OmToolStripMenuItem})
+        Me.MenuStrip1.Name = "MenuStrip1"
         '
         'FilesToolStripMenuItem
         '
@@ -100,16 +100,16 @@ Partial Class frmMain
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.SystemColors.ButtonFace
         Me.Controls.Add(Me.rtfResult)
-        Me.Controls.Add(Me.MainMenuStrip)
+        Me.Controls.Add(Me.MenuStrip1)
         Me.MaximizeBox = False
         Me.Name = "frmMain"
-        Me.MainMenuStrip.ResumeLayout(False)
-        Me.MainMenuStrip.PerformLayout()
+        Me.MenuStrip1.ResumeLayout(False)
+        Me.MenuStrip1.PerformLayout()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents MainMenuStrip As System.Windows.Forms.MenuStrip
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents FilesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents rtfResult As System.Windows.Forms.RichTextBox
     Friend WithEvents OmToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
